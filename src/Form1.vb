@@ -146,7 +146,7 @@ Public Class Form1
 
         'Load PlayArea items
         BuildObjects.BuildRobomazeObjects(RobomazeObjects)
-        BuildEnemies.BuildRobomaze2Enemies(RobomazeEnemies)
+        BuildEnemies.BuildRobomazeEnemies(RobomazeEnemies)
 
         ' Objects and enemies must be built first, because this reads RobomazeObjects(36) and the
         ' enemy list.
