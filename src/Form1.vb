@@ -227,9 +227,10 @@ Public Class Form1
                         pic = myItem.pics(0)
                         g.DrawImage(pic.pic, (xyStart.X - 135) * 8, (xyStart.Y - 135) * 8)
                     End If
-                    ' Non-tiled entries claim a boxWidth x boxHeight block of cells in the lookup.
-                    For x = xyStart.X To xyStart.X + pic.boxWidth - 1
-                        For y = xyStart.Y To xyStart.Y + pic.boxHeight - 1
+                    ' Non-tiled entries claim a boxWidth x boxHeight block of cells in the lookup,
+                    ' cut off at the grid's right and bottom edges.
+                    For x = xyStart.X To Math.Min(xyStart.X + pic.boxWidth, offsetAdjustment + cellCountX) - 1
+                        For y = xyStart.Y To Math.Min(xyStart.Y + pic.boxHeight, offsetAdjustment + cellCountY) - 1
                             RobomazeData.maps(mapNum).topRightLookup(x - 135, y - 135) = mapped
                         Next y
                     Next x

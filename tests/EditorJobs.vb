@@ -101,6 +101,10 @@ Public Class EditorJobs
             Mouse(editor, "OnMouseDown", MouseButtons.Left, 40, 20)
             Assert.Equal({slotCodeEnds(1), 175, 155, slotCodeEnds(2), slotCodeEnds(3)}, Slot(editor, slotCodeEnds(0)))
         Next
+        Pick(editor.dgEnemies, 0)
+        Mouse(editor, "OnMouseDown", MouseButtons.Left, 79, 46)
+        Assert.Equal({77, 214, 181, 35, 35}, Slot(editor, 7))
+        Assert.Equal(Grey, ColourAt(editor.picPlayArea.Image, 79, 46))
 
         Dim full = Enumerable.Range(0, 100).Select(Function(i) New Byte() {60, CByte(135 + i Mod 50), CByte(140 + i \ 50), 35, 35}).ToArray()
         Assert.Empty(LoadFile(editor, WriteLevel("LEVEL3.DAT", LevelBytes({Map(full)}))))
