@@ -43,7 +43,7 @@ Public Class PlayArea
     End Function
 
     ''' <summary>
-    ''' Clears the highest-numbered slot at this cell by filling its five rows with bytePound.
+    ''' Clears the highest-numbered used slot at this cell by filling its five rows with bytePound.
     ''' Returns that slot's index, or -1 when nothing matches. Returns -2 or -3 without searching
     ''' when X or Y is 0.
     ''' </summary>
@@ -55,8 +55,8 @@ Public Class PlayArea
         If xy.Y = 0 Then Return -3
 
         For i = 99 To 0 Step -1
-            ' Only the start X and Y are compared, so a slot with any code matches.
-            If bData(1, i) = xy.X And bData(2, i) = xy.Y Then
+            ' Free slots (codes 0-35) are skipped; of the rest, only the start X and Y are compared.
+            If bData(0, i) > 35 And bData(1, i) = xy.X And bData(2, i) = xy.Y Then
                 For x = 0 To 4
                     bData(x, i) = globals.bytePound
                 Next

@@ -38,6 +38,9 @@ Public Class Rules
         Assert.Equal(2, PlayArea.RemoveEntryAt(table, XY(145, 140)))
         Assert.Equal(Map({60, 145, 140, 35, 35}, {36, 150, 150, 35, 35}), table)
         Assert.Equal(2, PlayArea.GetEmptyEntry(table))
+        table = Map({60, 35, 35, 35, 35})
+        Assert.Equal(0, PlayArea.RemoveEntryAt(table, XY(35, 35)))
+        Assert.Equal(Map(), table)
         Assert.Equal(100, PlayArea.GetEmptyEntry(Map(Enumerable.Repeat(New Byte() {36, 140, 140, 35, 35}, 100).ToArray())))
     End Sub
 
