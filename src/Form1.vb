@@ -76,7 +76,8 @@ Public Class Form1
 
                         ' Copies all 500 bytes (5 x 100).
                         Array.Copy(mapData, RobomazeData.maps(mapOffset).bData, mapData.Length())
-
+                        ' A fresh table, so a short line in the next map leaves zeros, not this map's bytes.
+                        ReDim mapData(4, 99)
 
                         mapOffset = mapOffset + 1
                     End If

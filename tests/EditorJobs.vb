@@ -48,6 +48,10 @@ Public Class EditorJobs
         Assert.Equal(Grey, ColourAt(editor.picPlayArea.Image, 28, 10))
         Assert.Equal(Black, ColourAt(editor.picPlayArea.Image, 5, 5))
 
+        Dim shortLines = WriteLevel("LEVEL4.DAT", LevelBytes({TwoMaps()(0)}, String.Concat(Enumerable.Repeat("""""" & vbCrLf, 5))))
+        Assert.Empty(LoadFile(editor, shortLines))
+        Assert.Equal(New Byte(4, 99) {}, LoadedMaps(editor)(1).bData)
+
         Dim broken = WriteLevel("LEVEL2.DAT", LevelBytes({TwoMaps()(0)}, """###"))
         Dim said = LoadFile(editor, broken)
         Assert.Equal({"ERROR!: Error: Invalid data file (rowIn) -- ended file in row, make sure all lines end with a quote..."}, said)
