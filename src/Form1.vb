@@ -251,6 +251,8 @@ Public Class Form1
             RobomazeSelection.emptyEntry = 100
         End If
 
+        ' A hover copy shown in its place is released.
+        If picPlayArea.Image IsNot bmpPlayArea Then picPlayArea.Image.Dispose()
         picPlayArea.Image = bmpPlayArea
         picPlayArea.Invalidate()
 
@@ -385,6 +387,8 @@ Public Class Form1
                     curEnd = RobomazeData.maps(mapNum).topRightLookup(myStart.X, myStart.Y)
                     RemoveEntryAt(RobomazeData.maps(mapNum).bData, curEnd)
                     DrawMap(mapNum)
+                    g.Dispose()
+                    newBMP.Dispose()
                     newBMP = New Bitmap(bmpPlayArea)
                     g = Graphics.FromImage(newBMP)
                 End If
@@ -407,7 +411,10 @@ Public Class Form1
                 End If
             End If
 
-            picPlayArea.Image = CType(newBMP.Clone(), Image)
+            g.Dispose()
+            ' The hover copy this one replaces is released; bmpPlayArea itself stays.
+            If picPlayArea.Image IsNot bmpPlayArea Then picPlayArea.Image.Dispose()
+            picPlayArea.Image = newBMP
             picPlayArea.Invalidate()
 
             RobomazeSelection.prevMouseOver = myStart
@@ -616,7 +623,8 @@ Public Class Form1
     Private Sub picPlayArea_MouseLeave(sender As Object, e As System.EventArgs) Handles picPlayArea.MouseLeave
         RobomazeSelection.prevMouseOver.X = 0 + Byte.MaxValue
         RobomazeSelection.prevMouseOver.Y = 0 + Byte.MaxValue
-        ' Removes any hover preview.
+        ' Removes any hover preview, and releases it.
+        If picPlayArea.Image IsNot bmpPlayArea Then picPlayArea.Image.Dispose()
         picPlayArea.Image = bmpPlayArea.Clone
         picPlayArea.Invalidate()
     End Sub

@@ -90,6 +90,10 @@ Public Class EditorJobs
         Assert.Equal("20 10", editor.tbLocation.Text)
         Assert.Equal(Grey, ColourAt(editor.picPlayArea.Image, 20, 10))
         Assert.Equal(Black, ColourAt(CType(HiddenField(editor, "bmpPlayArea"), Bitmap), 20, 10))
+
+        Dim shown = editor.picPlayArea.Image
+        Mouse(editor, "OnMouseMove", MouseButtons.None, 21, 10)
+        Assert.Throws(Of ArgumentException)(Function() shown.Width)
     End Sub
 
     <Fact>
