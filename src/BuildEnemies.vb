@@ -40,6 +40,7 @@ Public Class BuildEnemies
                 tempGraph.DrawImage(turrets(turretH), 0, 0)
                 ' The body starts 28 px down the 48 px canvas, under the turret drawn at the top.
                 tempGraph.DrawImage(bodies(bodyL), 0, 28)
+                tempGraph.Dispose()
 
                 ' Box sizes count 8 px units: 48 / 8 = 6 rows and 32 / 8 = 4 columns.
                 enemies(count).boxHeight = 6
@@ -50,6 +51,7 @@ Public Class BuildEnemies
                 enemies(count).codeH = turretH + 3
                 enemies(count).codeL = bodyL + 5
                 enemies(count).pic = tempBMP.Clone
+                tempBMP.Dispose()
                 count += 1
             Next
         Next

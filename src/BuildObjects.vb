@@ -218,10 +218,14 @@ Public Class BuildObjects
             tempGraph = Graphics.FromImage(tempBMP)
             tempGraph.DrawImage(objects(72 - CodeOffset).pics(i).pic, 0, 0)
             objects(68 - CodeOffset).pics(i).pic = tempBMP.Clone
+            tempGraph.Dispose()
+            tempBMP.Dispose()
             tempBMP = New Bitmap(My.Resources._069)
             tempGraph = Graphics.FromImage(tempBMP)
             tempGraph.DrawImage(objects(72 - CodeOffset).pics(i).pic, 0, 0)
             objects(69 - CodeOffset).pics(i).pic = tempBMP.Clone
+            tempGraph.Dispose()
+            tempBMP.Dispose()
         Next
         'adding .pxWidth and .boxHeight to every existing .pics-pic
         For i As Integer = 0 To objects.Length - 1

@@ -97,7 +97,7 @@ Public Class Form1
         End While
 
         'check last byte in file
-        lastByte = b(b.Length - 1)
+        If b.Length > 0 Then lastByte = b(b.Length - 1)
         ' A final byte other than a quote or a line break is kept and written back on save.
         If lastByte <> 34 And lastByte <> 13 And lastByte <> 10 Then
             RobomazeData.lastByte = lastByte
@@ -245,6 +245,7 @@ Public Class Form1
                 End If
             End If
         Next i
+        g.Dispose()
 
         If Not skipMe Then
             ' 100 means every slot is used. Placing is refused and the hover preview is skipped.
