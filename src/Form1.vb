@@ -16,7 +16,7 @@ Public Class Form1
     ''' One slot per 8-pixel cell of the 640x376 play area (80 x 47). Each map's lookup is cloned
     ''' from this all-(0,0) grid on every redraw.
     ''' </summary>
-    Private topRightDefault(79, 46) As _XY
+    Private topLeftDefault(79, 46) As _XY
     Private bmpPlayArea As Bitmap
     Private fShown As Boolean = False
     ''' <summary>
@@ -43,7 +43,7 @@ Public Class Form1
         RobomazeData.lastByte = 0
         Dim b(), colOffset, rowIn, lastByte, mapOffset As Byte
         Dim mapData(4, 99) As Byte
-        Dim check34 As Boolean = False
+        Dim inQuotes As Boolean = False
         Dim i As UInt32
         colOffset = 0
         rowIn = 0
@@ -64,8 +64,8 @@ Public Class Form1
         While i < b.Length
             If b(i) = 34 Then
                 ' An opening quote starts a line and the closing quote finishes it.
-                check34 = Not check34
-                If Not check34 Then
+                inQuotes = Not inQuotes
+                If Not inQuotes Then
                     colOffset = colOffset + 1
                     ' After the fifth line the map is complete and is appended to maps.
                     If colOffset > 4 Then
@@ -83,7 +83,7 @@ Public Class Form1
                     End If
                     rowIn = 0
                 End If
-            ElseIf check34 Then
+            ElseIf inQuotes Then
                 ' A 101st byte inside quotes rejects the file.
                 If rowIn > 99 Then
                     ErrorBox("Invalid data file -- line > 100" & vbCrLf & "@ mapNum " & mapOffset & vbCrLf & "@ colOffset " & colOffset)
@@ -104,7 +104,7 @@ Public Class Form1
         End If
 
         'verify file integrity
-        If check34 Then
+        If inQuotes Then
             ErrorBox("Invalid data file (rowIn) -- ended file in row, make sure all lines end with a quote...")
             Return False
         End If
@@ -129,17 +129,17 @@ Public Class Form1
         AddHandler dgOther.CellClick, AddressOf dgClick
 
 
-        'Populate play area -> top-right X/Y lookups
+        'Populate play area -> top-left X/Y lookups
         Dim playMap As _XY
         playMap.X = 0
         playMap.Y = 0
         For x As Integer = 0 To 79
             For y As Integer = 0 To 46
-                topRightDefault(x, y) = playMap
+                topLeftDefault(x, y) = playMap
             Next y
         Next x
 
-        ' 640 x 376 pixels is 80 x 47 cells of 8 pixels, matching topRightDefault.
+        ' 640 x 376 pixels is 80 x 47 cells of 8 pixels, matching topLeftDefault.
         bmpPlayArea = New Bitmap(640, 376)
         Dim g As Graphics = Graphics.FromImage(bmpPlayArea)
         g.Clear(Color.Black)
@@ -179,20 +179,20 @@ Public Class Form1
         Dim myEnemy As _RobomazePic
         Dim mapped As _XY
         Dim pic As _RobomazePic
-        Dim cellX, code, startX, startY, cellY, endX, endY2 As Byte
+        Dim entryEndX, code, startX, startY, entryEndY, endX, endY As Byte
         Dim skipMe As Boolean = False
 
         ' Fresh lookup: each covered cell gets its entry's raw start X/Y, and uncovered cells stay
         ' (0,0). Where entries overlap, later slots overwrite earlier ones.
-        RobomazeData.maps(mapNum).topRightLookup = topRightDefault.Clone()
+        RobomazeData.maps(mapNum).topLeftLookup = topLeftDefault.Clone()
 
         For i = 0 To 99
             Dim xyStart As _XY
             code = RobomazeData.maps(mapNum).bData(0, i)
             xyStart.X = CInt(RobomazeData.maps(mapNum).bData(1, i))
             xyStart.Y = CInt(RobomazeData.maps(mapNum).bData(2, i))
-            cellX = RobomazeData.maps(mapNum).bData(3, i)
-            cellY = RobomazeData.maps(mapNum).bData(4, i)
+            entryEndX = RobomazeData.maps(mapNum).bData(3, i)
+            entryEndY = RobomazeData.maps(mapNum).bData(4, i)
 
             mapped.X = xyStart.X
             mapped.Y = xyStart.Y
@@ -205,23 +205,23 @@ Public Class Form1
                 ' (135,135) and end (137,135) draw cells 0-2 of row 0.
                 If myItem.tile Then
                     startX = xyStart.X
-                    endX = cellX
+                    endX = entryEndX
                     For x = startX To endX
                         startY = xyStart.Y
-                        endY2 = cellY
-                        For y = startY To endY2
+                        endY = entryEndY
+                        For y = startY To endY
                             g.DrawImage(myItem.pics(0).pic, (x - 135) * 8, (y - 135) * 8)
-                            RobomazeData.maps(mapNum).topRightLookup(x - 135, y - 135) = mapped
+                            RobomazeData.maps(mapNum).topLeftLookup(x - 135, y - 135) = mapped
                         Next y
                     Next x
                 Else
                     ' These codes take their picture from the variant in the end-X byte. Code 77
                     ' looks it up among the enemies.
                     If code = 68 Or code = 69 Or code = 72 Then
-                        pic = BuildObjects.GetObject(code, cellX, RobomazeObjects)
+                        pic = BuildObjects.GetObject(code, entryEndX, RobomazeObjects)
                         g.DrawImage(pic.pic, (xyStart.X - 135) * 8, (xyStart.Y - 135) * 8)
                     ElseIf code = 77 Then
-                        myEnemy = GetEnemy(cellX, RobomazeEnemies)
+                        myEnemy = GetEnemy(entryEndX, RobomazeEnemies)
                         g.DrawImage(myEnemy.pic, (xyStart.X - 135) * 8, (xyStart.Y - 135) * 8)
                         pic = myEnemy
                     Else
@@ -232,7 +232,7 @@ Public Class Form1
                     ' cut off at the grid's right and bottom edges.
                     For x = xyStart.X To Math.Min(xyStart.X + pic.boxWidth, offsetAdjustment + cellCountX) - 1
                         For y = xyStart.Y To Math.Min(xyStart.Y + pic.boxHeight, offsetAdjustment + cellCountY) - 1
-                            RobomazeData.maps(mapNum).topRightLookup(x - 135, y - 135) = mapped
+                            RobomazeData.maps(mapNum).topLeftLookup(x - 135, y - 135) = mapped
                         Next y
                     Next x
                 End If
@@ -361,7 +361,7 @@ Public Class Form1
     ''' Dragging with the left button while erasing removes entries along the way.
     ''' </summary>
     Private Sub picPlayArea_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles picPlayArea.MouseMove
-        Dim myStart, myEnd, curEnd As _XY, newBMP As Bitmap
+        Dim myStart, myLookup As _XY, newBMP As Bitmap
         Dim g As Graphics
         Dim fullPos As _RobomazeStartEndXY
         Dim x, y As Byte
@@ -385,8 +385,8 @@ Public Class Form1
                 If e.Button = Windows.Forms.MouseButtons.Left Then
                     ' Removes the entry whose start X/Y the lookup gives for this cell, then
                     ' redraws and copies the new base image.
-                    curEnd = RobomazeData.maps(mapNum).topRightLookup(myStart.X, myStart.Y)
-                    RemoveEntryAt(RobomazeData.maps(mapNum).bData, curEnd)
+                    myLookup = RobomazeData.maps(mapNum).topLeftLookup(myStart.X, myStart.Y)
+                    RemoveEntryAt(RobomazeData.maps(mapNum).bData, myLookup)
                     DrawMap(mapNum)
                     g.Dispose()
                     newBMP.Dispose()
@@ -522,39 +522,39 @@ Public Class Form1
     ''' object records the drag start, and anything else is placed in the first free slot.
     ''' </summary>
     Private Sub picPlayArea_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles picPlayArea.MouseDown
-        Dim myPosition, myLookup As _XY, ITem As Integer
+        Dim myPosition, myLookup As _XY, entry As Integer
 
         If Not enablesClick Then Exit Sub
 
         myPosition.X = GetBoxX(e.X)
         myPosition.Y = GetBoxY(e.Y)
 
-        myLookup = RobomazeData.maps(mapNum).topRightLookup(myPosition.X, myPosition.Y)
+        myLookup = RobomazeData.maps(mapNum).topLeftLookup(myPosition.X, myPosition.Y)
 
         ' Finds the slot whose start X/Y match the lookup. When none match, the For loop leaves
-        ' ITem at 100.
-        For ITem = 0 To 99
-            If RobomazeData.maps(mapNum).bData(1, ITem) = myLookup.X And RobomazeData.maps(mapNum).bData(2, ITem) = myLookup.Y Then
+        ' entry at 100.
+        For entry = 0 To 99
+            If RobomazeData.maps(mapNum).bData(1, entry) = myLookup.X And RobomazeData.maps(mapNum).bData(2, entry) = myLookup.Y Then
                 Exit For
             End If
-        Next ITem
+        Next entry
 
         'show raw data
         If e.Button() = Windows.Forms.MouseButtons.Right Then
-            If ITem > 99 Then Exit Sub
+            If entry > 99 Then Exit Sub
             Dim msg As String = vbTab & vbTab & "X" & vbTab & "Y" & vbCrLf
             ' Shows both the stored values and the cell values (stored - 135).
             msg = msg & "box: " & vbTab & vbTab & (myPosition.X + 135) & vbTab & (myPosition.Y + 135) & vbCrLf
             msg = msg & vbTab & vbTab & "[" & CStr(CInt(myPosition.X)) & vbTab & CStr(CInt(myPosition.Y)) & "]" & vbCrLf & vbCrLf
-            msg = msg & "start:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(1, ITem) & vbTab & RobomazeData.maps(mapNum).bData(2, ITem) & vbCrLf
-            msg = msg & vbTab & vbTab & "[" & CStr(CInt(RobomazeData.maps(mapNum).bData(1, ITem)) - 135) & vbTab & CStr(CInt(RobomazeData.maps(mapNum).bData(2, ITem)) - 135) & "]" & vbCrLf & vbCrLf
-            msg = msg & "end:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(3, ITem) & vbTab & RobomazeData.maps(mapNum).bData(4, ITem) & vbCrLf
-            msg = msg & vbTab & vbTab & "[" & CStr(CInt(RobomazeData.maps(mapNum).bData(3, ITem)) - 135) & vbTab & CStr(CInt(RobomazeData.maps(mapNum).bData(4, ITem)) - 135) & "]" & vbCrLf & vbCrLf
-            msg = msg & "entry: " & ITem & vbCrLf
-            msg = msg & "code: " & RobomazeData.maps(mapNum).bData(0, ITem)
+            msg = msg & "start:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(1, entry) & vbTab & RobomazeData.maps(mapNum).bData(2, entry) & vbCrLf
+            msg = msg & vbTab & vbTab & "[" & CStr(CInt(RobomazeData.maps(mapNum).bData(1, entry)) - 135) & vbTab & CStr(CInt(RobomazeData.maps(mapNum).bData(2, entry)) - 135) & "]" & vbCrLf & vbCrLf
+            msg = msg & "end:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(3, entry) & vbTab & RobomazeData.maps(mapNum).bData(4, entry) & vbCrLf
+            msg = msg & vbTab & vbTab & "[" & CStr(CInt(RobomazeData.maps(mapNum).bData(3, entry)) - 135) & vbTab & CStr(CInt(RobomazeData.maps(mapNum).bData(4, entry)) - 135) & "]" & vbCrLf & vbCrLf
+            msg = msg & "entry: " & entry & vbCrLf
+            msg = msg & "code: " & RobomazeData.maps(mapNum).bData(0, entry)
             MessageBox.Show(msg, "Raw Data View", MessageBoxButtons.OK)
         ElseIf RobomazeSelection.code > 200 Then    'erase tool
-            myLookup = RobomazeData.maps(mapNum).topRightLookup(myPosition.X, myPosition.Y)
+            myLookup = RobomazeData.maps(mapNum).topLeftLookup(myPosition.X, myPosition.Y)
             RemoveEntryAt(RobomazeData.maps(mapNum).bData, myLookup)
             DrawMap(mapNum)
         ElseIf RobomazeObjects(RobomazeSelection.code - 36).tile Then

@@ -112,7 +112,7 @@ End Structure
 
 Structure _RobomazeMap
     Public bData(,) As Byte
-    Public topRightLookup(,) As _XY
+    Public topLeftLookup(,) As _XY
 End Structure
 
 Structure _RobomazeFile
