@@ -189,8 +189,8 @@ Public Class Form1
         For i = 0 To 99
             Dim xyStart As _XY
             code = RobomazeData.maps(mapNum).bData(0, i)
-            xyStart.X = CInt(RobomazeData.maps(mapNum).bData(1, i))
-            xyStart.Y = CInt(RobomazeData.maps(mapNum).bData(2, i))
+            xyStart.X = RobomazeData.maps(mapNum).bData(1, i)
+            xyStart.Y = RobomazeData.maps(mapNum).bData(2, i)
             entryEndX = RobomazeData.maps(mapNum).bData(3, i)
             entryEndY = RobomazeData.maps(mapNum).bData(4, i)
 
@@ -258,8 +258,8 @@ Public Class Form1
         picPlayArea.Invalidate()
 
         ' 255 is outside the 80 x 47 grid, so the next mouse move always repaints.
-        RobomazeSelection.prevMouseOver.X = 0 + Byte.MaxValue
-        RobomazeSelection.prevMouseOver.Y = 0 + Byte.MaxValue
+        RobomazeSelection.prevMouseOver.X = Byte.MaxValue
+        RobomazeSelection.prevMouseOver.Y = Byte.MaxValue
     End Sub
 
     ''' <summary>
@@ -289,7 +289,7 @@ Public Class Form1
                     bw.Write(CByte(34))
 
                     For j = 0 To 99
-                        bw.Write(CByte(RobomazeData.maps(mapNum).bData(i, j)))
+                        bw.Write(RobomazeData.maps(mapNum).bData(i, j))
                     Next j
 
                     bw.Write(CByte(34))
@@ -303,7 +303,7 @@ Public Class Form1
                 bw.Write(CByte(34))
 
                 For j = 0 To 99
-                    bw.Write(CByte(RobomazeData.maps(oneMap).bData(i, j)))
+                    bw.Write(RobomazeData.maps(oneMap).bData(i, j))
                 Next j
 
                 bw.Write(CByte(34))
@@ -545,11 +545,11 @@ Public Class Form1
             Dim msg As String = vbTab & vbTab & "X" & vbTab & "Y" & vbCrLf
             ' Shows both the stored values and the cell values (stored - 135).
             msg = msg & "box: " & vbTab & vbTab & (myPosition.X + 135) & vbTab & (myPosition.Y + 135) & vbCrLf
-            msg = msg & vbTab & vbTab & "[" & CStr(CInt(myPosition.X)) & vbTab & CStr(CInt(myPosition.Y)) & "]" & vbCrLf & vbCrLf
+            msg = msg & vbTab & vbTab & "[" & myPosition.X & vbTab & myPosition.Y & "]" & vbCrLf & vbCrLf
             msg = msg & "start:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(1, entry) & vbTab & RobomazeData.maps(mapNum).bData(2, entry) & vbCrLf
-            msg = msg & vbTab & vbTab & "[" & CStr(CInt(RobomazeData.maps(mapNum).bData(1, entry)) - 135) & vbTab & CStr(CInt(RobomazeData.maps(mapNum).bData(2, entry)) - 135) & "]" & vbCrLf & vbCrLf
+            msg = msg & vbTab & vbTab & "[" & (RobomazeData.maps(mapNum).bData(1, entry) - 135) & vbTab & (RobomazeData.maps(mapNum).bData(2, entry) - 135) & "]" & vbCrLf & vbCrLf
             msg = msg & "end:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(3, entry) & vbTab & RobomazeData.maps(mapNum).bData(4, entry) & vbCrLf
-            msg = msg & vbTab & vbTab & "[" & CStr(CInt(RobomazeData.maps(mapNum).bData(3, entry)) - 135) & vbTab & CStr(CInt(RobomazeData.maps(mapNum).bData(4, entry)) - 135) & "]" & vbCrLf & vbCrLf
+            msg = msg & vbTab & vbTab & "[" & (RobomazeData.maps(mapNum).bData(3, entry) - 135) & vbTab & (RobomazeData.maps(mapNum).bData(4, entry) - 135) & "]" & vbCrLf & vbCrLf
             msg = msg & "entry: " & entry & vbCrLf
             msg = msg & "code: " & RobomazeData.maps(mapNum).bData(0, entry)
             MessageBox.Show(msg, "Raw Data View", MessageBoxButtons.OK)
@@ -622,8 +622,8 @@ Public Class Form1
     End Sub
 
     Private Sub picPlayArea_MouseLeave(sender As Object, e As System.EventArgs) Handles picPlayArea.MouseLeave
-        RobomazeSelection.prevMouseOver.X = 0 + Byte.MaxValue
-        RobomazeSelection.prevMouseOver.Y = 0 + Byte.MaxValue
+        RobomazeSelection.prevMouseOver.X = Byte.MaxValue
+        RobomazeSelection.prevMouseOver.Y = Byte.MaxValue
         ' Removes any hover preview, and releases it.
         If picPlayArea.Image IsNot bmpPlayArea Then picPlayArea.Image.Dispose()
         picPlayArea.Image = bmpPlayArea.Clone
@@ -653,8 +653,8 @@ Public Class Form1
         pnlMapArea.Enabled = False
         tbFName.Clear()
 
-        RobomazeSelection.prevMouseOver.X = 0 + Byte.MaxValue
-        RobomazeSelection.prevMouseOver.Y = 0 + Byte.MaxValue
+        RobomazeSelection.prevMouseOver.X = Byte.MaxValue
+        RobomazeSelection.prevMouseOver.Y = Byte.MaxValue
 
         If Not LoadLevels(OpenFileDialog1.FileName) Then
             Timer1.Enabled = True

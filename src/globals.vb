@@ -15,7 +15,7 @@ Public Class globals
     ''' PlayArea fills every row of an object slot with this byte to mark the slot free.
     ''' </summary>
     Public Const bytePound As Byte = 35
-    Public Const byteQuote As Byte = Asc(Chr(34))
+    Public Const byteQuote As Byte = 34
     Public Const byteLF As Byte = 10
     Public Const byteCR As Byte = 13
 
