@@ -63,8 +63,8 @@ Public Class BuildEnemies
                 .codeL = &H5
                 .pxWidth = .pic.Width
                 .pxHeight = .pic.Height
-                .boxWidth = .pxWidth / 8
-                .boxHeight = .pxHeight / 8
+                .boxWidth = .pxWidth / pxSize
+                .boxHeight = .pxHeight / pxSize
             End With
             count += 1
         Next
@@ -73,8 +73,8 @@ Public Class BuildEnemies
             .pic = My.Resources._077_ERROR
             .pxHeight = .pic.Height
             .pxWidth = .pic.Width
-            .boxHeight = .pxHeight / 8
-            .boxWidth = .pxWidth / 8
+            .boxHeight = .pxHeight / pxSize
+            .boxWidth = .pxWidth / pxSize
             ' &HFF matches no built code, so the error image cannot be taken for a real enemy.
             .codeH = &HFF
             .codeL = &HFF

@@ -8,12 +8,12 @@ Public Class BuildObjects
     Public Shared Function GetObject(ByVal code1 As Integer, ByVal objCode As Integer, ByRef objects() As _RobomazeObject) As _RobomazePic
         If code1 <> 68 And code1 <> 69 And code1 <> 72 Then Return objError
         If objCode < 35 Or objCode > 44 Then Return objError
-        Return objects(code1 - 36).pics(objCode - 35)
+        Return objects(code1 - offsetObjects).pics(objCode - offsetobjects72)
     End Function
     Public Shared Sub BuildRobomazeObjects(ByRef objects() As _RobomazeObject)
         ' This red 8 by 8 square becomes the image for object 77; tempBMP is reused for other
         ' images further down.
-        Dim tempBMP As New Bitmap(8, 8)
+        Dim tempBMP As New Bitmap(pxSize, pxSize)
         Dim tempGraph As Graphics = Graphics.FromImage(tempBMP)
         tempGraph.Clear(Color.Red)
         With objError
@@ -22,12 +22,12 @@ Public Class BuildObjects
             .codeL = 0
             .pxHeight = .pic.Height
             .pxWidth = .pic.Width
-            .boxHeight = .pxHeight / 8
-            .boxWidth = .pxWidth / 8
+            .boxHeight = .pxHeight / pxSize
+            .boxWidth = .pxWidth / pxSize
         End With
 
         ' Object code N lives at objects(N - 36), so ReDim objects(44) covers codes 36 to 80.
-        Dim CodeOffset As Integer = &H24
+        Dim CodeOffset As Integer = offsetObjects
         ReDim objects(44)
         With objects(&H24 - CodeOffset)
             .tile = False
@@ -235,8 +235,8 @@ Public Class BuildObjects
                     .pxWidth = .pic.Width
                     .pxHeight = .pic.Height
                     ' Sizes count 8 px units; a 16 by 24 px picture gives 2 by 3 boxes.
-                    .boxHeight = .pxHeight / 8
-                    .boxWidth = .pxWidth / 8
+                    .boxHeight = .pxHeight / pxSize
+                    .boxWidth = .pxWidth / pxSize
                     ' codeH gives back the object code and codeL the objCode GetObject takes. For
                     ' example, objects(36).pics(9) gets codeH 72 and codeL 44, and every single
                     ' image gets codeL 35.

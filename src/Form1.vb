@@ -62,7 +62,7 @@ Public Class Form1
         End Try
 
         While i < b.Length
-            If b(i) = 34 Then
+            If b(i) = byteQuote Then
                 ' An opening quote starts a line and the closing quote finishes it.
                 inQuotes = Not inQuotes
                 If Not inQuotes Then
@@ -99,7 +99,7 @@ Public Class Form1
         'check last byte in file
         If b.Length > 0 Then lastByte = b(b.Length - 1)
         ' A final byte other than a quote or a line break is kept and written back on save.
-        If lastByte <> 34 And lastByte <> 13 And lastByte <> 10 Then
+        If lastByte <> byteQuote And lastByte <> byteCR And lastByte <> byteLF Then
             RobomazeData.lastByte = lastByte
         End If
 
@@ -140,7 +140,7 @@ Public Class Form1
         Next x
 
         ' 640 x 376 pixels is 80 x 47 cells of 8 pixels, matching topLeftDefault.
-        bmpPlayArea = New Bitmap(640, 376)
+        bmpPlayArea = New Bitmap(totalWidth, totalHeight)
         Dim g As Graphics = Graphics.FromImage(bmpPlayArea)
         g.Clear(Color.Black)
         picPlayArea.Image = bmpPlayArea
@@ -188,18 +188,18 @@ Public Class Form1
 
         For i = 0 To 99
             Dim xyStart As _XY
-            code = RobomazeData.maps(mapNum).bData(0, i)
-            xyStart.X = RobomazeData.maps(mapNum).bData(1, i)
-            xyStart.Y = RobomazeData.maps(mapNum).bData(2, i)
-            entryEndX = RobomazeData.maps(mapNum).bData(3, i)
-            entryEndY = RobomazeData.maps(mapNum).bData(4, i)
+            code = RobomazeData.maps(mapNum).bData(arrayCode, i)
+            xyStart.X = RobomazeData.maps(mapNum).bData(arraySX, i)
+            xyStart.Y = RobomazeData.maps(mapNum).bData(arraySY, i)
+            entryEndX = RobomazeData.maps(mapNum).bData(arrayEX, i)
+            entryEndY = RobomazeData.maps(mapNum).bData(arrayEY, i)
 
             mapped.X = xyStart.X
             mapped.Y = xyStart.Y
 
             ' Codes 0-35 mark a free slot. Codes 36 and up index RobomazeObjects at code - 36.
-            If code > 35 Then
-                myItem = RobomazeObjects(code - 36)
+            If code > bytePound Then
+                myItem = RobomazeObjects(code - offsetObjects)
 
                 ' Tiled objects fill every cell from start to end inclusive. For example, start
                 ' (135,135) and end (137,135) draw cells 0-2 of row 0.
@@ -210,8 +210,8 @@ Public Class Form1
                         startY = xyStart.Y
                         endY = entryEndY
                         For y = startY To endY
-                            g.DrawImage(myItem.pics(0).pic, (x - 135) * 8, (y - 135) * 8)
-                            RobomazeData.maps(mapNum).topLeftLookup(x - 135, y - 135) = mapped
+                            g.DrawImage(myItem.pics(0).pic, (x - offsetAdjustment) * pxSize, (y - offsetAdjustment) * pxSize)
+                            RobomazeData.maps(mapNum).topLeftLookup(x - offsetAdjustment, y - offsetAdjustment) = mapped
                         Next y
                     Next x
                 Else
@@ -219,20 +219,20 @@ Public Class Form1
                     ' looks it up among the enemies.
                     If code = 68 Or code = 69 Or code = 72 Then
                         pic = BuildObjects.GetObject(code, entryEndX, RobomazeObjects)
-                        g.DrawImage(pic.pic, (xyStart.X - 135) * 8, (xyStart.Y - 135) * 8)
+                        g.DrawImage(pic.pic, (xyStart.X - offsetAdjustment) * pxSize, (xyStart.Y - offsetAdjustment) * pxSize)
                     ElseIf code = 77 Then
                         myEnemy = GetEnemy(entryEndX, RobomazeEnemies)
-                        g.DrawImage(myEnemy.pic, (xyStart.X - 135) * 8, (xyStart.Y - 135) * 8)
+                        g.DrawImage(myEnemy.pic, (xyStart.X - offsetAdjustment) * pxSize, (xyStart.Y - offsetAdjustment) * pxSize)
                         pic = myEnemy
                     Else
                         pic = myItem.pics(0)
-                        g.DrawImage(pic.pic, (xyStart.X - 135) * 8, (xyStart.Y - 135) * 8)
+                        g.DrawImage(pic.pic, (xyStart.X - offsetAdjustment) * pxSize, (xyStart.Y - offsetAdjustment) * pxSize)
                     End If
                     ' Non-tiled entries claim a boxWidth x boxHeight block of cells in the lookup,
                     ' cut off at the grid's right and bottom edges.
                     For x = xyStart.X To Math.Min(xyStart.X + pic.boxWidth, offsetAdjustment + cellCountX) - 1
                         For y = xyStart.Y To Math.Min(xyStart.Y + pic.boxHeight, offsetAdjustment + cellCountY) - 1
-                            RobomazeData.maps(mapNum).topLeftLookup(x - 135, y - 135) = mapped
+                            RobomazeData.maps(mapNum).topLeftLookup(x - offsetAdjustment, y - offsetAdjustment) = mapped
                         Next y
                     Next x
                 End If
@@ -286,29 +286,29 @@ Public Class Form1
         If oneMap < 0 Then
             Do While mapNum < RobomazeData.maps.Length
                 For i = 0 To 4
-                    bw.Write(CByte(34))
+                    bw.Write(byteQuote)
 
                     For j = 0 To 99
                         bw.Write(RobomazeData.maps(mapNum).bData(i, j))
                     Next j
 
-                    bw.Write(CByte(34))
-                    bw.Write(CByte(13))
-                    bw.Write(CByte(10))
+                    bw.Write(byteQuote)
+                    bw.Write(byteCR)
+                    bw.Write(byteLF)
                 Next
                 mapNum = mapNum + 1
             Loop
         Else
             For i = 0 To 4
-                bw.Write(CByte(34))
+                bw.Write(byteQuote)
 
                 For j = 0 To 99
                     bw.Write(RobomazeData.maps(oneMap).bData(i, j))
                 Next j
 
-                bw.Write(CByte(34))
-                bw.Write(CByte(13))
-                bw.Write(CByte(10))
+                bw.Write(byteQuote)
+                bw.Write(byteCR)
+                bw.Write(byteLF)
             Next
         End If
 
@@ -394,21 +394,21 @@ Public Class Form1
                     g = Graphics.FromImage(newBMP)
                 End If
 
-                g.DrawImage(My.Resources._999_erase_8, myStart.X * 8, myStart.Y * 8)
-            ElseIf e.Button = Windows.Forms.MouseButtons.Left And RobomazeObjects(RobomazeSelection.code - 36).tile Then 'object
+                g.DrawImage(My.Resources._999_erase_8, myStart.X * pxSize, myStart.Y * pxSize)
+            ElseIf e.Button = Windows.Forms.MouseButtons.Left And RobomazeObjects(RobomazeSelection.code - offsetObjects).tile Then 'object
                 ' A left-drag with a tiled object previews the rectangle between the press cell
                 ' and this one.
                 fullPos = GetFullXY(myStart, RobomazeSelection.clickStart)
                 For x = fullPos.startXY.X To fullPos.endXY.X
                     For y = fullPos.startXY.Y To fullPos.endXY.Y
-                        g.DrawImage(RobomazeObjects(RobomazeSelection.code - 36).pics(0).pic, x * 8, y * 8)
+                        g.DrawImage(RobomazeObjects(RobomazeSelection.code - offsetObjects).pics(0).pic, x * pxSize, y * pxSize)
                     Next y
                 Next x
             Else
-                If Not RobomazeObjects(RobomazeSelection.code - 36).tile Then
-                    g.DrawImage(picCurrentSelection.Image, myStart.X * 8, myStart.Y * 8)
+                If Not RobomazeObjects(RobomazeSelection.code - offsetObjects).tile Then
+                    g.DrawImage(picCurrentSelection.Image, myStart.X * pxSize, myStart.Y * pxSize)
                 Else        'draws a single tile of the object
-                    g.DrawImage(RobomazeObjects(RobomazeSelection.code - 36).pics(0).pic, myStart.X * 8, myStart.Y * 8)
+                    g.DrawImage(RobomazeObjects(RobomazeSelection.code - offsetObjects).pics(0).pic, myStart.X * pxSize, myStart.Y * pxSize)
                 End If
             End If
 
@@ -439,25 +439,25 @@ Public Class Form1
                 g = Graphics.FromImage(bmp)
                 For t1 = 0 To 2 - 1
                     For t2 = 0 To 2 - 1
-                        g.DrawImage(RobomazeObjects(o).pics(0).pic, t1 * 8, t2 * 8)
+                        g.DrawImage(RobomazeObjects(o).pics(0).pic, t1 * pxSize, t2 * pxSize)
                     Next t2
                 Next t1
 
                 myRow = dgWalls.Rows(dgWalls.Rows.Count - 1)
-                myRow.Cells(0).Value = bmp.Clone()
-                myRow.Cells(1).Value = o + 36
-                myRow.Cells(2).Value = 0 'objects width
+                myRow.Cells(dgcol_pic).Value = bmp.Clone()
+                myRow.Cells(dgcol_code).Value = o + offsetObjects
+                myRow.Cells(dgcol_code2).Value = 0 'objects width
                 myRow.Height = bmp.Height + 4
                 myRow = Nothing
             Else
                 ' Codes 72 and 77 are listed in the pickups and enemies grids instead.
-                If Not o + 36 = 72 And Not o + 36 = 77 Then
+                If Not o + offsetObjects = 72 And Not o + offsetObjects = 77 Then
                     For i = 0 To (RobomazeObjects(o).pics.Length() - 1)
                         dgObjects.Rows.Add()
                         myRow = dgObjects.Rows(dgObjects.Rows.Count - 1)
-                        myRow.Cells(0).Value = RobomazeObjects(o).pics(i).pic
-                        myRow.Cells(1).Value = o + 36   'code
-                        myRow.Cells(2).Value = 35 + i   'object height (type 6)
+                        myRow.Cells(dgcol_pic).Value = RobomazeObjects(o).pics(i).pic
+                        myRow.Cells(dgcol_code).Value = o + offsetObjects   'code
+                        myRow.Cells(dgcol_code2).Value = offsetobjects72 + i   'object height (type 6)
                         myRow.Height = RobomazeObjects(o).pics(i).pic.Height + 4 'set height to image height
                         myRow = Nothing
                     Next i
@@ -469,9 +469,9 @@ Public Class Form1
         For i = 0 To RobomazeObjects(36).pics.Length() - 1
             dgPickups.Rows.Add()
             myRow = dgPickups.Rows(dgPickups.Rows.Count - 1)
-            myRow.Cells(0).Value = RobomazeObjects(36).pics(i).pic
-            myRow.Cells(1).Value = 72
-            myRow.Cells(2).Value = 35 + i   'object height (type 6)
+            myRow.Cells(dgcol_pic).Value = RobomazeObjects(36).pics(i).pic
+            myRow.Cells(dgcol_code).Value = 72
+            myRow.Cells(dgcol_code2).Value = offsetobjects72 + i   'object height (type 6)
             myRow.Height = RobomazeObjects(36).pics(i).pic.Height + 4 'set height to image height
             myRow = Nothing
         Next i
@@ -480,20 +480,20 @@ Public Class Form1
         For i = 0 To RobomazeEnemies.Length - 1
             dgEnemies.Rows.Add()
             myRow = dgEnemies.Rows(dgEnemies.Rows.Count - 1)
-            myRow.Cells(0).Value = RobomazeEnemies(i).pic
-            myRow.Cells(1).Value = 77
+            myRow.Cells(dgcol_pic).Value = RobomazeEnemies(i).pic
+            myRow.Cells(dgcol_code).Value = 77
             ' For example, codeH 2 and codeL 5 give 25.
-            myRow.Cells(2).Value = RobomazeEnemies(i).codeH * 10 + RobomazeEnemies(i).codeL
+            myRow.Cells(dgcol_code2).Value = RobomazeEnemies(i).codeH * 10 + RobomazeEnemies(i).codeL
             myRow.Height = RobomazeEnemies(i).pic.Height() + 4
             myRow = Nothing
         Next i
 
         dgOther.Rows.Add()
         myRow = dgOther.Rows(0)
-        myRow.Cells(0).Value = My.Resources._999_erase
+        myRow.Cells(dgcol_pic).Value = My.Resources._999_erase
         ' 255 selects the erase tool (any code above 200).
-        myRow.Cells(1).Value = 255
-        myRow.Cells(2).Value = 0
+        myRow.Cells(dgcol_code).Value = 255
+        myRow.Cells(dgcol_code2).Value = 0
         myRow.Height = My.Resources._999_erase.Height + 4
         myRow = Nothing
     End Sub
@@ -507,9 +507,9 @@ Public Class Form1
         If e.RowIndex < 0 Then Exit Sub
 
         dg = sender
-        RobomazeSelection.code = dg.CurrentRow.Cells(1).Value
-        RobomazeSelection.endX = dg.CurrentRow.Cells(2).Value
-        RobomazeSelection.pic = CType(dg.CurrentRow.Cells(0).Value, Bitmap)
+        RobomazeSelection.code = dg.CurrentRow.Cells(dgcol_code).Value
+        RobomazeSelection.endX = dg.CurrentRow.Cells(dgcol_code2).Value
+        RobomazeSelection.pic = CType(dg.CurrentRow.Cells(dgcol_pic).Value, Bitmap)
         picCurrentSelection.Image = CType(RobomazeSelection.pic.Clone(), Image)
 
 
@@ -534,7 +534,7 @@ Public Class Form1
         ' Finds the slot whose start X/Y match the lookup. When none match, the For loop leaves
         ' entry at 100.
         For entry = 0 To 99
-            If RobomazeData.maps(mapNum).bData(1, entry) = myLookup.X And RobomazeData.maps(mapNum).bData(2, entry) = myLookup.Y Then
+            If RobomazeData.maps(mapNum).bData(arraySX, entry) = myLookup.X And RobomazeData.maps(mapNum).bData(arraySY, entry) = myLookup.Y Then
                 Exit For
             End If
         Next entry
@@ -544,20 +544,20 @@ Public Class Form1
             If entry > 99 Then Exit Sub
             Dim msg As String = vbTab & vbTab & "X" & vbTab & "Y" & vbCrLf
             ' Shows both the stored values and the cell values (stored - 135).
-            msg = msg & "box: " & vbTab & vbTab & (myPosition.X + 135) & vbTab & (myPosition.Y + 135) & vbCrLf
+            msg = msg & "box: " & vbTab & vbTab & (myPosition.X + offsetAdjustment) & vbTab & (myPosition.Y + offsetAdjustment) & vbCrLf
             msg = msg & vbTab & vbTab & "[" & myPosition.X & vbTab & myPosition.Y & "]" & vbCrLf & vbCrLf
-            msg = msg & "start:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(1, entry) & vbTab & RobomazeData.maps(mapNum).bData(2, entry) & vbCrLf
-            msg = msg & vbTab & vbTab & "[" & (RobomazeData.maps(mapNum).bData(1, entry) - 135) & vbTab & (RobomazeData.maps(mapNum).bData(2, entry) - 135) & "]" & vbCrLf & vbCrLf
-            msg = msg & "end:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(3, entry) & vbTab & RobomazeData.maps(mapNum).bData(4, entry) & vbCrLf
-            msg = msg & vbTab & vbTab & "[" & (RobomazeData.maps(mapNum).bData(3, entry) - 135) & vbTab & (RobomazeData.maps(mapNum).bData(4, entry) - 135) & "]" & vbCrLf & vbCrLf
+            msg = msg & "start:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(arraySX, entry) & vbTab & RobomazeData.maps(mapNum).bData(arraySY, entry) & vbCrLf
+            msg = msg & vbTab & vbTab & "[" & (RobomazeData.maps(mapNum).bData(arraySX, entry) - offsetAdjustment) & vbTab & (RobomazeData.maps(mapNum).bData(arraySY, entry) - offsetAdjustment) & "]" & vbCrLf & vbCrLf
+            msg = msg & "end:" & vbTab & vbTab & RobomazeData.maps(mapNum).bData(arrayEX, entry) & vbTab & RobomazeData.maps(mapNum).bData(arrayEY, entry) & vbCrLf
+            msg = msg & vbTab & vbTab & "[" & (RobomazeData.maps(mapNum).bData(arrayEX, entry) - offsetAdjustment) & vbTab & (RobomazeData.maps(mapNum).bData(arrayEY, entry) - offsetAdjustment) & "]" & vbCrLf & vbCrLf
             msg = msg & "entry: " & entry & vbCrLf
-            msg = msg & "code: " & RobomazeData.maps(mapNum).bData(0, entry)
+            msg = msg & "code: " & RobomazeData.maps(mapNum).bData(arrayCode, entry)
             MessageBox.Show(msg, "Raw Data View", MessageBoxButtons.OK)
         ElseIf RobomazeSelection.code > 200 Then    'erase tool
             myLookup = RobomazeData.maps(mapNum).topLeftLookup(myPosition.X, myPosition.Y)
             RemoveEntryAt(RobomazeData.maps(mapNum).bData, myLookup)
             DrawMap(mapNum)
-        ElseIf RobomazeObjects(RobomazeSelection.code - 36).tile Then
+        ElseIf RobomazeObjects(RobomazeSelection.code - offsetObjects).tile Then
             RobomazeSelection.clickStart.X = myPosition.X
             RobomazeSelection.clickStart.Y = myPosition.Y
         Else
@@ -566,20 +566,20 @@ Public Class Form1
                 Exit Sub
             End If
             'write to the mapData
-            RobomazeData.maps(mapNum).bData(0, RobomazeSelection.emptyEntry) = RobomazeSelection.code
-            RobomazeData.maps(mapNum).bData(1, RobomazeSelection.emptyEntry) = myPosition.X + 135
-            RobomazeData.maps(mapNum).bData(2, RobomazeSelection.emptyEntry) = myPosition.Y + 135
-            RobomazeData.maps(mapNum).bData(3, RobomazeSelection.emptyEntry) = RobomazeSelection.endX
+            RobomazeData.maps(mapNum).bData(arrayCode, RobomazeSelection.emptyEntry) = RobomazeSelection.code
+            RobomazeData.maps(mapNum).bData(arraySX, RobomazeSelection.emptyEntry) = myPosition.X + offsetAdjustment
+            RobomazeData.maps(mapNum).bData(arraySY, RobomazeSelection.emptyEntry) = myPosition.Y + offsetAdjustment
+            RobomazeData.maps(mapNum).bData(arrayEX, RobomazeSelection.emptyEntry) = RobomazeSelection.endX
             ' Non-tiled entries get 35 in the end-Y byte by default.
-            RobomazeData.maps(mapNum).bData(4, RobomazeSelection.emptyEntry) = 35
+            RobomazeData.maps(mapNum).bData(arrayEY, RobomazeSelection.emptyEntry) = 35
 
             ' Codes 75 and 76 overwrite both end bytes with fixed pairs.
             If RobomazeSelection.code = 75 Then
-                RobomazeData.maps(mapNum).bData(3, RobomazeSelection.emptyEntry) = 136
-                RobomazeData.maps(mapNum).bData(4, RobomazeSelection.emptyEntry) = 180
+                RobomazeData.maps(mapNum).bData(arrayEX, RobomazeSelection.emptyEntry) = 136
+                RobomazeData.maps(mapNum).bData(arrayEY, RobomazeSelection.emptyEntry) = 180
             ElseIf RobomazeSelection.code = 76 Then
-                RobomazeData.maps(mapNum).bData(3, RobomazeSelection.emptyEntry) = 135
-                RobomazeData.maps(mapNum).bData(4, RobomazeSelection.emptyEntry) = 207
+                RobomazeData.maps(mapNum).bData(arrayEX, RobomazeSelection.emptyEntry) = 135
+                RobomazeData.maps(mapNum).bData(arrayEY, RobomazeSelection.emptyEntry) = 207
             End If
 
             DrawMap(mapNum)
@@ -599,7 +599,7 @@ Public Class Form1
         If Not e.Button = Windows.Forms.MouseButtons.Left Then Exit Sub
         If RobomazeSelection.code > 200 Then Exit Sub 'can't erase when mouse up
         ' Non-tiled objects were already placed on MouseDown.
-        If Not RobomazeObjects(RobomazeSelection.code - 36).tile Then Exit Sub
+        If Not RobomazeObjects(RobomazeSelection.code - offsetObjects).tile Then Exit Sub
         If RobomazeSelection.emptyEntry > 99 Then
             ErrorBox("All 100 slots in this map are being used. Please remove some items from the map.")
             Exit Sub
@@ -612,11 +612,11 @@ Public Class Form1
         Dim fullPos As _RobomazeStartEndXY = GetFullXY(myEnd, RobomazeSelection.clickStart)
 
         'write to the mapData
-        RobomazeData.maps(mapNum).bData(0, RobomazeSelection.emptyEntry) = RobomazeSelection.code
-        RobomazeData.maps(mapNum).bData(1, RobomazeSelection.emptyEntry) = fullPos.startXY.X + 135
-        RobomazeData.maps(mapNum).bData(2, RobomazeSelection.emptyEntry) = fullPos.startXY.Y + 135
-        RobomazeData.maps(mapNum).bData(3, RobomazeSelection.emptyEntry) = fullPos.endXY.X + 135
-        RobomazeData.maps(mapNum).bData(4, RobomazeSelection.emptyEntry) = fullPos.endXY.Y + 135
+        RobomazeData.maps(mapNum).bData(arrayCode, RobomazeSelection.emptyEntry) = RobomazeSelection.code
+        RobomazeData.maps(mapNum).bData(arraySX, RobomazeSelection.emptyEntry) = fullPos.startXY.X + offsetAdjustment
+        RobomazeData.maps(mapNum).bData(arraySY, RobomazeSelection.emptyEntry) = fullPos.startXY.Y + offsetAdjustment
+        RobomazeData.maps(mapNum).bData(arrayEX, RobomazeSelection.emptyEntry) = fullPos.endXY.X + offsetAdjustment
+        RobomazeData.maps(mapNum).bData(arrayEY, RobomazeSelection.emptyEntry) = fullPos.endXY.Y + offsetAdjustment
 
         DrawMap(mapNum)
     End Sub

@@ -32,7 +32,7 @@ Public Class PlayArea
         Dim i As Byte = 0
 
         Do While i < 100
-            If bData(0, i) = globals.bytePound Then
+            If bData(globals.arrayCode, i) = globals.bytePound Then
                 Exit Do
             Else
                 i += 1
@@ -56,7 +56,7 @@ Public Class PlayArea
 
         For i = 99 To 0 Step -1
             ' Free slots (codes 0-35) are skipped; of the rest, only the start X and Y are compared.
-            If bData(0, i) > 35 And bData(1, i) = xy.X And bData(2, i) = xy.Y Then
+            If bData(globals.arrayCode, i) > globals.bytePound And bData(globals.arraySX, i) = xy.X And bData(globals.arraySY, i) = xy.Y Then
                 For x = 0 To 4
                     bData(x, i) = globals.bytePound
                 Next
